@@ -108,6 +108,9 @@ Public Class UCWeightTable
             ' AutoGenerateColumns has to be False before then, or the grid would also create
             ' columns from the table.
             .DataSource = BsWeight
+            ' Mono binds a column to its DataPropertyName only when the grid binds again, so a new
+            ' BindingContext makes the columns added in DataSourceChanged show their values.
+            .BindingContext = New BindingContext
         End With
 
         'MyScale Laden
