@@ -56,7 +56,13 @@ Namespace AutoUpdaterDotNET
                 Dialog.Controls.AddRange({Message, Buttons})
                 Dialog.AcceptButton = ButDownload
                 Dialog.CancelButton = ButLater
-                If Dialog.ShowDialog() = DialogResult.OK Then Process.Start(downloadUrl)
+                If Dialog.ShowDialog() = DialogResult.OK Then
+                    Try
+                        Process.Start(downloadUrl)
+                    Catch ex As ComponentModel.Win32Exception
+                        ' No program is there to open the link (Mono finds none here); the program goes on.
+                    End Try
+                End If
             End Using
         End Sub
 

@@ -352,18 +352,19 @@ Namespace System.Windows.Forms.DataVisualization.Charting
                                           CSng(Plot.Bottom - (Y - MinY) / (MaxY - MinY) * Plot.Height))
 
             DrawAxes(G, Area, Plot, MinX, MaxX, MinY, MaxY, ToScreen)
+            ' Lines first, inside the area; then markers and value labels of the points in the Y range.
             G.SetClip(Plot)
             For Each S As Series In Series
-                If S.Points.Count = 0 Then Continue For
                 Dim Screen As PointF() = S.Points.Select(Function(P) ToScreen(P.XValue, P.YValues(0))).ToArray
                 Using LinePen As Pen = MakePen(S.Color, S.BorderWidth, S.BorderDashStyle)
                     If Screen.Length > 1 Then G.DrawLines(LinePen, Screen)
                 End Using
-                If S.MarkerSize > 0 Then DrawMarkers(G, S, Screen)
             Next
             G.ResetClip()
             For Each S As Series In Series
-                If S.IsValueShownAsLabel Then DrawValueLabels(G, S, ToScreen)
+                Dim Shown As List(Of DataPoint) = S.Points.Where(Function(P) P.YValues(0) >= MinY AndAlso P.YValues(0) <= MaxY).ToList
+                If S.MarkerSize > 0 Then DrawMarkers(G, S, Shown.Select(Function(P) ToScreen(P.XValue, P.YValues(0))).ToArray)
+                If S.IsValueShownAsLabel Then DrawValueLabels(G, S, Shown, ToScreen)
             Next
             If Legends.Count > 0 Then DrawLegend(G, Legends(0), Plot)
         End Sub
@@ -384,10 +385,13 @@ Namespace System.Windows.Forms.DataVisualization.Charting
 
         Private Sub DrawAxes(ByVal g As Graphics, ByVal area As ChartArea, ByVal plot As RectangleF, ByVal minX As Double, ByVal maxX As Double, ByVal minY As Double, ByVal maxY As Double, ByVal toScreen As Func(Of Double, Double, PointF))
             Using AxisPen As New Pen(ForeColor), TextBrush As New SolidBrush(ForeColor)
-                ' Five steps on Y, each labelled in the axis' format.
+                ' Y is labelled at the first round step of 1, 2, 5 or 10 times a power of ten that
+                ' gives at most five steps.
+                Dim StepY As Double = 10 ^ Math.Floor(Math.Log10((maxY - minY) / 5))
+                Dim Ratio As Double = (maxY - minY) / 5 / StepY
+                StepY *= If(Ratio <= 1, 1, If(Ratio <= 2, 2, If(Ratio <= 5, 5, 10)))
                 Using GridPen As Pen = MakePen(area.AxisY.MajorGrid.LineColor, 1, area.AxisY.MajorGrid.LineDashStyle)
-                    For i As Integer = 0 To 5
-                        Dim Y As Double = minY + (maxY - minY) * i / 5
+                    For Y As Double = Math.Ceiling(minY / StepY - 0.000001) * StepY To maxY + StepY / 1000 Step StepY
                         Dim P As PointF = toScreen(minX, Y)
                         If area.AxisY.MajorGrid.Enabled Then g.DrawLine(GridPen, plot.Left, P.Y, plot.Right, P.Y)
                         Dim Label As String = Y.ToString(area.AxisY.LabelStyle.Format)
@@ -424,9 +428,9 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             End Using
         End Sub
 
-        Private Sub DrawValueLabels(ByVal g As Graphics, ByVal s As Series, ByVal toScreen As Func(Of Double, Double, PointF))
+        Private Sub DrawValueLabels(ByVal g As Graphics, ByVal s As Series, ByVal points As List(Of DataPoint), ByVal toScreen As Func(Of Double, Double, PointF))
             Using BackBrush As New SolidBrush(s.LabelBackColor), TextBrush As New SolidBrush(s.LabelForeColor), BorderPen As Pen = MakePen(s.LabelBorderColor, s.LabelBorderWidth, s.LabelBorderDashStyle)
-                For Each Point As DataPoint In s.Points
+                For Each Point As DataPoint In points
                     Dim P As PointF = toScreen(Point.XValue, Point.YValues(0))
                     Dim Label As String = Point.YValues(0).ToString(s.LabelFormat)
                     Dim LabelSize As SizeF = g.MeasureString(Label, Font)

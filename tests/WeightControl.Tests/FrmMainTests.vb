@@ -82,7 +82,7 @@ Public Class FrmMainTests
     Public Sub EditLast_RewritesTheLastRowFromTheDialog()
         SeedFile((#3/1/2026#, 82.4F, 82.0F), (#3/2/2026#, 82.0F, 81.5F))
         StartMain()
-        Dim Opened As (Time As String, Transfer As Decimal, Current As Decimal, DateLocked As Boolean)
+        Dim Opened As (Time As String, Transfer As Decimal, Current As Decimal, DateLocked As Boolean) = Nothing
         WhenShown(Function(F) TypeOf F Is FrmEditWeight,
                   Sub(F)
                       Dim Dialog = CType(F, FrmEditWeight)
