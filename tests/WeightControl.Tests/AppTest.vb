@@ -36,12 +36,11 @@ Public MustInherit Class AppTest
     End Sub
 
     ''' <summary>Creates and shows FrmMain as the application does, which loads Weight.xml.</summary>
-    Protected Function StartMain() As FrmMain
+    Protected Sub StartMain()
         Main = New FrmMain
         Main.Show()
         Application.DoEvents()
-        Return Main
-    End Function
+    End Sub
 
     ''' <summary>
     ''' Starts a timer that waits for the first open form that matches and hands it to answer; a
@@ -60,7 +59,7 @@ Public MustInherit Class AppTest
         Waiter.Start()
     End Sub
 
-    ''' <summary>Answers the next message box with result and returns its caption and text.</summary>
+    ''' <summary>Answers the next message box with result; the function returned gives its caption once shown.</summary>
     Protected Shared Function AnswerMessage(result As DialogResult) As Func(Of String)
         Dim Caption As String = Nothing
         WhenShown(Function(F) F.GetType.Assembly IsNot GetType(FrmMain).Assembly,
