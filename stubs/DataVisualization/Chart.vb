@@ -287,10 +287,8 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             For Each S As Series In Series
                 If S.YValueMembers = "" Then Continue For
                 S.Points.Clear()
-                Dim Index As Integer = 0
                 For Each Row As Object In CType(DataSource, IEnumerable)
-                    Index += 1
-                    Dim X As Object = If(S.XValueMember = "", Index, TypeDescriptor.GetProperties(Row)(S.XValueMember).GetValue(Row))
+                    Dim X As Object = TypeDescriptor.GetProperties(Row)(S.XValueMember).GetValue(Row)
                     Dim Y As Object = TypeDescriptor.GetProperties(Row)(S.YValueMembers).GetValue(Row)
                     S.Points.Add(New DataPoint(If(TypeOf X Is Date, CDate(X).ToOADate, CDbl(X)), CDbl(Y)))
                 Next
