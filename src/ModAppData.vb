@@ -63,6 +63,9 @@ Module ModAppData
                 IO.File.Copy(GetAppDatasetFile, GetApplicationDataFolder() & "WeightCopy.xml", True)
                 'if an error, then get the dataset Copy
             Catch ex As Exception
+                For Each T As DataTable In MyDSWeight.Tables
+                    T.EndLoadData()
+                Next
                 MessageBox.Show(ex.Message, My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 If IO.File.Exists(GetApplicationDataFolder() & "WeightCopy.xml") Then
                     Dim file As New IO.FileInfo(GetApplicationDataFolder() & "WeightCopy.xml")

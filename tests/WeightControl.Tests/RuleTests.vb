@@ -35,15 +35,18 @@ Public Class RuleTests
     End Sub
 
     <Fact>
-    Public Sub AppData_UnreadableFileIsReportedAndLeavesNoData()
+    Public Sub AppData_UnreadableFileIsReportedAndLeavesAnEmptyWorkingTable()
         IO.File.WriteAllText(GetAppDatasetFile(), "no weights here")
         Dim Caption = AnswerMessage(DialogResult.OK)
 
-        LoadAppDataset()
+        StartMain()
 
         Assert.NotNull(Caption())
         Assert.Equal(0, MyDSWeight.DtWeight.Count)
         Assert.False(IO.File.Exists(GetApplicationDataFolder() & "WeightCopy.xml"))
+        ' The failed read must not leave the table in load mode, which hides new rows from the grid.
+        Seed((#3/1/2026#, 82.4F, 82.0F))
+        Assert.Equal(1, Main.MyWeightTable.DgvWeight.Rows.Count)
     End Sub
 
     <Fact>
