@@ -46,12 +46,14 @@ Public Class UCWeightDiagram
         ' the range is -0.1 to 0.1.
         ChtWeight.ChartAreas(0).AxisY.Minimum = GetMinimumWeight(R) - 0.1
         ChtWeight.ChartAreas(0).AxisY.Maximum = GetMaximumWeight(R) + 0.1
-        ' Forecasting needs at least two points. Below that neither series is rebound.
+        ' Forecasting needs at least two points. Below that the trend series is emptied.
+        ChtWeight.DataBind()
         If DvWeights.Count >= 2 Then
-            ChtWeight.DataBind()
             ' Series(0) is the input and Series(1) receives the exponential forecast, one period
             ' ahead, without error bands.
             ChtWeight.DataManipulator.FinancialFormula(DataVisualization.Charting.FinancialFormula.Forecasting, "Exponential,1,false,false", ChtWeight.Series(0), ChtWeight.Series(1))
+        Else
+            ChtWeight.Series(1).Points.Clear()
         End If
     End Sub
     Protected Overrides Sub OnLoad(e As EventArgs)
@@ -194,7 +196,7 @@ Public Class UCWeightDiagram
 
     Private Sub UCWeightDiagram_Disposed(sender As Object, e As EventArgs) Handles Me.Disposed
         ' DvWeights is Nothing if the control is disposed before OnLoad.
-        DvWeights.Dispose()
+        DvWeights?.Dispose()
     End Sub
 
     Private Sub CbMonth_SelectionChangeCommitted(sender As Object, e As EventArgs) Handles CbMonth.SelectionChangeCommitted

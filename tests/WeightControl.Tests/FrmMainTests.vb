@@ -133,6 +133,15 @@ Public Class FrmMainTests
         Assert.Equal(String.Format(Language.Cht_Recording, Globalization.CultureInfo.CurrentCulture.DateTimeFormat.MonthNames(2), 2026), Chart.Titles(0).Text)
         Assert.Equal(81.4, Chart.ChartAreas(0).AxisY.Minimum, 5)
         Assert.Equal(82.1, Chart.ChartAreas(0).AxisY.Maximum, 5)
+
+        ' February has one entry: its point replaces March's and no trend is drawn.
+        Main.MyWeightDiagram.CbMonth.SelectedIndex = 1
+        Main.MyWeightDiagram.SetWeightsFilter()
+        Assert.Equal(1, Chart.Series(0).Points.Count)
+        Assert.Empty(Chart.Series(1).Points)
+
+        ' A chart that was never shown can still be disposed.
+        Call New UCWeightDiagram().Dispose()
     End Sub
 
     <Fact>
