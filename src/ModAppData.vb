@@ -1,5 +1,3 @@
-Imports System.Globalization
-
 Module ModAppData
     ''' <summary>
     ''' Shared by every form, so all views read and change one set of rows. IncludeSchema only
@@ -9,10 +7,9 @@ Module ModAppData
     'transfer of the weight from the calendar form to the weightcontrol
     Public MyStartWeightTransfer As Decimal = 50
     Sub DataGridViewDoubleBuffered(Dgv As DataGridView, Setting As Boolean)
-        Dim DgvType As Type = Dgv.[GetType]()
         ' DoubleBuffered is protected on Control, so it can only be reached by reflection with the
         ' NonPublic flag.
-        Dim Pi As Reflection.PropertyInfo = DgvType.GetProperty("DoubleBuffered", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+        Dim Pi As Reflection.PropertyInfo = Dgv.GetType().GetProperty("DoubleBuffered", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
         Pi.SetValue(Dgv, Setting, Nothing)
     End Sub
     Function GetApplicationDataFolder() As String
