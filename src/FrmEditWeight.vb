@@ -176,16 +176,15 @@ Partial Public Class FrmEditWeight
 
     Private Sub FrmEditWeight_Paint(sender As Object, e As PaintEventArgs) Handles MyBase.Paint
         ' Positionen ermitteln, bei denen die Trennlinien angezeigt werden sollen.
-        Dim MyGraphics As Graphics = e.Graphics
         ' Erstellen des Stiftes zum Zeichnen der Linie
         Using MyPen As New Pen(SystemColors.AppWorkspace, 2)
             Dim MyY As Integer
             ' Zeichnen der ersten Linie
             MyY = ButCancel.Top - 5
-            MyGraphics.DrawLine(MyPen, 10, MyY, Me.ClientSize.Width - 10, MyY)
+            e.Graphics.DrawLine(MyPen, 10, MyY, Me.ClientSize.Width - 10, MyY)
             ' Zeichnen der zweiten Linie
             MyY = LabWeightTransfer.Top - 15
-            MyGraphics.DrawLine(MyPen, 10, MyY, Me.ClientSize.Width - 10, MyY)
+            e.Graphics.DrawLine(MyPen, 10, MyY, Me.ClientSize.Width - 10, MyY)
         End Using
     End Sub
 

@@ -125,7 +125,6 @@ Public Class UCWeightDiagram
                 'Definitions for the x-axis
                 .AxisX.MajorGrid.Enabled = True
                 .AxisX.LabelStyle.Angle = -45
-                .AxisX.MajorGrid.Enabled = True
                 .AxisX.MajorGrid.LineDashStyle = ChartDashStyle.Dash
                 .AxisX.MajorGrid.LineColor = SystemColors.ControlDarkDark
                 .AxisX.Interval = 2

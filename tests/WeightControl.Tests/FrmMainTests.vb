@@ -1,6 +1,6 @@
 ''' <summary>
-''' One test a job, through FrmMain as the application starts it: its toolbar buttons, the dialogs
-''' they open and the two views it creates.
+''' One test per task of the main window, through FrmMain as the application starts it: its
+''' toolbar buttons, the dialogs they open and the two views it creates.
 ''' </summary>
 Public Class FrmMainTests
     Inherits AppTest

@@ -1,6 +1,6 @@
 ''' <summary>
-''' The rules and error paths that the jobs rest on: the stored data, the add dialog and the table's
-''' formatting.
+''' The rules and error paths that the main window's tasks rest on: the stored data, the add dialog
+''' and the table's formatting.
 ''' </summary>
 Public Class RuleTests
     Inherits AppTest
